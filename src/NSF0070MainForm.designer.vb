@@ -2,6 +2,116 @@ Partial Class NSF0070MainForm
 	Inherits System.Windows.Forms.Form
 
 #Region "Windows フォーム デザイナで生成されたコード "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		InitializeComponent()
+	End Sub
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	Private components As System.ComponentModel.IContainer
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents Frame4 As System.Windows.Forms.GroupBox
+	Public WithEvents Frame5 As System.Windows.Forms.GroupBox
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents Label10 As System.Windows.Forms.Label
+	Public WithEvents Label11 As System.Windows.Forms.Label
+	Public WithEvents Label12 As System.Windows.Forms.Label
+	Public WithEvents Label13 As System.Windows.Forms.Label
+	Public WithEvents Label14 As System.Windows.Forms.Label
+	Public WithEvents Label15 As System.Windows.Forms.Label
+	Public WithEvents Label16 As System.Windows.Forms.Label
+	Public WithEvents Label17 As System.Windows.Forms.Label
+	Public WithEvents Label18 As System.Windows.Forms.Label
+	Public WithEvents Label19 As System.Windows.Forms.Label
+	Public WithEvents Label2 As System.Windows.Forms.Label
+	Public WithEvents Label20 As System.Windows.Forms.Label
+	Public WithEvents Label21 As System.Windows.Forms.Label
+	Public WithEvents Label22 As System.Windows.Forms.Label
+	Public WithEvents Label23 As System.Windows.Forms.Label
+	Public WithEvents Label24 As System.Windows.Forms.Label
+	Public WithEvents Label25 As System.Windows.Forms.Label
+	Public WithEvents Label26 As System.Windows.Forms.Label
+	Public WithEvents Label27 As System.Windows.Forms.Label
+	Public WithEvents Label28 As System.Windows.Forms.Label
+	Public WithEvents Label29 As System.Windows.Forms.Label
+	Public WithEvents Label3 As System.Windows.Forms.Label
+	Public WithEvents Label30 As System.Windows.Forms.Label
+	Public WithEvents Label31 As System.Windows.Forms.Label
+	Public WithEvents Label32 As System.Windows.Forms.Label
+	Public WithEvents Label33 As System.Windows.Forms.Label
+	Public WithEvents Label34 As System.Windows.Forms.Label
+	Public WithEvents Label35 As System.Windows.Forms.Label
+	Public WithEvents Label36 As System.Windows.Forms.Label
+	Public WithEvents Label4 As System.Windows.Forms.Label
+	Public WithEvents Label5 As System.Windows.Forms.Label
+	Public WithEvents Label6 As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents Label8 As System.Windows.Forms.Label
+	Public WithEvents Label9 As System.Windows.Forms.Label
+	Public WithEvents cmb_customer As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_derivery As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_div_sale As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_gread As System.Windows.Forms.ComboBox
+	Public WithEvents cmb_product As System.Windows.Forms.ComboBox
+	Public WithEvents cmd_cancel As System.Windows.Forms.Button
+	Public WithEvents cmd_del As System.Windows.Forms.Button
+	Public WithEvents cmd_end As System.Windows.Forms.Button
+	Public WithEvents cmd_ins As System.Windows.Forms.Button
+	Public WithEvents cmd_kaishi As System.Windows.Forms.Button
+	Public WithEvents cmd_sale_history As System.Windows.Forms.Button
+	Public WithEvents cmd_save As System.Windows.Forms.Button
+	Public WithEvents cmd_ship_history As System.Windows.Forms.Button
+	Public WithEvents cmd_upd As System.Windows.Forms.Button
+	Public WithEvents fra_dts As System.Windows.Forms.GroupBox
+	Public WithEvents fra_dts2 As System.Windows.Forms.GroupBox
+	Public WithEvents txt_Tax_marume As System.Windows.Forms.TextBox
+	Public WithEvents txt_Tax_marume1 As System.Windows.Forms.TextBox
+	Public WithEvents txt_cdGread As System.Windows.Forms.TextBox
+	Public WithEvents txt_changed As System.Windows.Forms.TextBox
+	Public WithEvents txt_customer As System.Windows.Forms.TextBox
+	Public WithEvents txt_derivery As System.Windows.Forms.TextBox
+	Public WithEvents txt_div_sale As System.Windows.Forms.TextBox
+	Public WithEvents txt_div_tax As System.Windows.Forms.TextBox
+	Public WithEvents txt_dt_sale As System.Windows.Forms.TextBox
+	Public WithEvents txt_dt_ship_product As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_day As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_day2 As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_month As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_month2 As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_year As System.Windows.Forms.TextBox
+	Public WithEvents txt_dts_year2 As System.Windows.Forms.TextBox
+	Public WithEvents txt_marumeketa As System.Windows.Forms.TextBox
+	Public WithEvents txt_marumeketa1 As System.Windows.Forms.TextBox
+	Public WithEvents txt_mode As System.Windows.Forms.TextBox
+	Public WithEvents txt_moist As System.Windows.Forms.TextBox
+	Public WithEvents txt_money As System.Windows.Forms.TextBox
+	Public WithEvents txt_money_adjust As System.Windows.Forms.TextBox
+	Public WithEvents txt_money_adjustafter As System.Windows.Forms.TextBox
+	Public WithEvents txt_money_freight As System.Windows.Forms.TextBox
+	Public WithEvents txt_no_moist As System.Windows.Forms.TextBox
+	Public WithEvents txt_no_moistslc As System.Windows.Forms.TextBox
+	Public WithEvents txt_no_sale As System.Windows.Forms.TextBox
+	Public WithEvents txt_no_ship_product As System.Windows.Forms.TextBox
+	Public WithEvents txt_note As System.Windows.Forms.TextBox
+	Public WithEvents txt_percent As System.Windows.Forms.TextBox
+	Public WithEvents txt_price_unit_freght As System.Windows.Forms.TextBox
+	Public WithEvents txt_product As System.Windows.Forms.TextBox
+	Public WithEvents txt_rate_tax As System.Windows.Forms.TextBox
+	Public WithEvents txt_subselectedSale As System.Windows.Forms.TextBox
+	Public WithEvents txt_subselectedShip As System.Windows.Forms.TextBox
+	Public WithEvents txt_tax As System.Windows.Forms.TextBox
+	Public WithEvents txt_termid As System.Windows.Forms.TextBox
+	Public WithEvents txt_unit_price As System.Windows.Forms.TextBox
+	Public WithEvents txt_weight As System.Windows.Forms.TextBox
 
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()

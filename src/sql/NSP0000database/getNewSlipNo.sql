@@ -1,0 +1,1 @@
+select no_slip as NO_SLIP from t_slipno where id = @p0 {1}

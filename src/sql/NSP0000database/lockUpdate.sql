@@ -1,0 +1,1 @@
+update t_sysdata set dt_update = now() where id = 1
