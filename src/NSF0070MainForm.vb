@@ -35,6 +35,7 @@ Partial Friend Class NSF0070MainForm
 		
 		
 		lvcls_form = New z0form 
+		If gvcls_thisApp.initFormMain(lvcls_form) = False Then Exit Function
 		lvcls_form.thisObject = Me
 		lvcls_form.init() 
 		

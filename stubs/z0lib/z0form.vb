@@ -137,17 +137,21 @@ Namespace z0lib
             Return If(lgrd.CurrentCell Is Nothing, 0, lgrd.CurrentCell.RowIndex + 1)
         End Function
 
-        ''' <summary>Applies [edit group]: lines control.Property=value.</summary>
+        ''' <summary>Applies [edit group]: lines control.Property=value, or @group for that group's lines.</summary>
         Public Function editItems(ByVal vpstr_group As String) As Boolean
             For Each lstr_line As String In lsection("edit " & vpstr_group)
-                Dim lstr_target() As String = lkey(lstr_line).Split("."c)
-                lwrite(lcontrol(lstr_target(0)), lstr_target(1), lvalueOf(lstr_line))
+                If lstr_line.StartsWith("@") Then
+                    editItems(lstr_line.Substring(1))
+                Else
+                    Dim lstr_target() As String = lkey(lstr_line).Split("."c)
+                    lwrite(lcontrol(lstr_target(0)), lstr_target(1), lvalueOf(lstr_line))
+                End If
             Next
             Return True
         End Function
 
         ''' <summary>
-        ''' Applies [check group]: lines control=kind,kind|label with the kinds required, numeric and
+        ''' Applies [check group]: lines control=kind,kind|label with the kinds require, numeric and
         ''' date (yyyy/mm/dd). The first failure is shown and focused, and False returned.
         ''' </summary>
         Public Function checkItems(ByVal vpstr_group As String) As Boolean
@@ -158,7 +162,7 @@ Namespace z0lib
                 For Each lstr_kind As String In lstr_rule(0).Split(","c)
                     Dim lbln_ok As Boolean
                     Select Case lstr_kind.Trim()
-                        Case "required" : lbln_ok = lstr_text <> ""
+                        Case "require" : lbln_ok = lstr_text <> ""
                         Case "numeric" : lbln_ok = lstr_text = "" OrElse IsNumeric(lstr_text)
                         Case Else : lbln_ok = lisDate(lstr_text)
                     End Select

@@ -25,7 +25,7 @@ Namespace z0lib
                 Next
             End If
             Dim lstr_text As String = ""
-            lvdic_messages.TryGetValue(vpstr_section & "|" & vpstr_key, lstr_text)
+            If Not lvdic_messages.TryGetValue(vpstr_section & "|" & vpstr_key, lstr_text) Then lstr_text = ""
             If vpbln_replace Then lstr_text = lstr_text.Replace("%1", vpstr_arg)
             Return lstr_text
         End Function

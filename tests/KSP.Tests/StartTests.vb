@@ -8,6 +8,7 @@ Public Class StartTests
         RunMain(Sub(f)
                     Assert.Equal("ins", f.txt_mode.Text)
                     Assert.Equal("42", f.txt_no_sale.Text)
+                    Assert.Equal("", f.txt_changed.Text)
                 End Sub)
     End Sub
 
@@ -48,7 +49,7 @@ Public Class StartTests
                 f.cmd_end.PerformClick()
             End Sub)
         StartProgram()
-        Dim ask = New z0lib.z0message().getMessage("common", "query.changedend")
+        Dim ask = Msg("common", "query.changedend")
         Assert.Equal({ask, ask}, Shown)
     End Sub
 End Class

@@ -108,16 +108,30 @@ Friend Module Ui
         timer.Start()
     End Sub
 
-    ''' <summary>Starts the program, runs body on its main form, then closes it as 終了 does (answering Yes if asked).</summary>
+    ''' <summary>Starts the program, runs body on its main form, then closes it as 終了 does (answering Yes if asked,
+    ''' and keeping in Shown only what the body was shown).</summary>
     Public Sub RunMain(body As Action(Of NSF0070MainForm))
+        Dim asked = 0
         OnForm(Of NSF0070MainForm)(
             Sub(f)
                 body(f)
+                asked = Shown.Count
                 If f.txt_changed.Text <> "" Then Box("Yes")
                 f.cmd_end.PerformClick()
             End Sub)
         StartProgram()
+        Shown.RemoveRange(asked, Shown.Count - asked)
     End Sub
+
+    ''' <summary>Moves the focus off a control as the user does, raising its Leave event.</summary>
+    Public Sub LeaveControl(ctl As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The text of a message of message.ini.</summary>
+    Public Function Msg(section As String, key As String, Optional arg As String = Nothing) As String
+        Return New z0lib.z0message().getMessage(section, key, arg IsNot Nothing, arg)
+    End Function
 
     Private Function OpenForms() As List(Of Form)
         Return Application.OpenForms.Cast(Of Form)().ToList()
