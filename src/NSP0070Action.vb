@@ -1513,7 +1513,7 @@ cancel:
                      "lDBInsertsale", _
                      lstr_param_common) = False Then
 
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
         End If
 
@@ -1522,7 +1522,7 @@ cancel:
                         "lDBUpdateShipProduct", _
                         lstr_param_common) = False Then
 
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
         End If
 
@@ -1531,7 +1531,7 @@ cancel:
                         "lDBUpdateCRTkanri", _
                         lstr_param_common) = False Then
 
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
         End If
 
@@ -1584,7 +1584,7 @@ cancel:
                          "lDBUpdateSale", _
                         lstr_param_common) = False Then
 
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
         End If
 
@@ -1629,7 +1629,7 @@ cancel:
         If lvcls_db.executeFile(LC_PID, _
                          "lDBdeleteSale", _
                         lstr_param_common) = False Then
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
         End If
 
@@ -1637,7 +1637,7 @@ cancel:
         If lvcls_db.executeFile(LC_PID, _
                         "lDBUpdateShipProductRe", _
                         lstr_param_common) = False Then
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
 
         End If
@@ -1647,7 +1647,7 @@ cancel:
                 "lDBUpdateCRTkanri", _
                 lstr_param_common) = False Then
 
-            lvcls_disp.dispError(lvcls_sysdb.getLastError)
+            lvcls_disp.dispError(lvcls_db.getLastError)
             GoTo cancel
 
         End If

@@ -61,6 +61,9 @@ Friend Module Ui
             If app.startup() Then app.openFormMain()
         Finally
             timers.ForEach(Sub(t) t.Dispose())
+            ' The dialogs are the program's default instances: a new run gets new ones.
+            Global.KSP.My.MyProject.Forms.NSF0070SubForm = Nothing
+            Global.KSP.My.MyProject.Forms.NSF0071MainForm = Nothing
         End Try
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Assert.Empty(steps)
