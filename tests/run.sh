@@ -13,7 +13,6 @@ mysql -uksp -pksp ksp < db/schema.sql
 mysql -uksp -pksp ksp < db/sample.sql
 dotnet build tests/KSP.Tests/KSP.Tests.vbproj -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-export MONO_IOMAP=all
 xvfb-run -a mono "$runner" tests/KSP.Tests/bin/Debug/net48/KSP.Tests.dll -parallel none -noshadow | tee /tmp/ksp-tests.log
 # The closing line in the plain form: N passed, N failed
 awk -F'[:,] *' '/Total:/ {print $2 - $4 - $6 - $8 " passed, " $4 + $6 " failed"}' /tmp/ksp-tests.log
