@@ -69,9 +69,10 @@ Namespace z0lib
             For Each lstr_line As String In lsection("combos")
                 lbindCombo(lkey(lstr_line), lvalueOf(lstr_line).Split("|"c))
             Next
+            Dim lset_inputs As New HashSet(Of String)
             For Each lstr_line As String In lsection("calcs")
                 For Each lm As Match In Regex.Matches(lvalueOf(lstr_line).Split(":"c)(1), "[A-Za-z_]\w*")
-                    AddHandler lcontrol(lm.Value).TextChanged, AddressOf lcalc
+                    If lset_inputs.Add(lm.Value) Then AddHandler lcontrol(lm.Value).TextChanged, AddressOf lcalc
                 Next
             Next
             For Each lstr_line As String In lsection("events")

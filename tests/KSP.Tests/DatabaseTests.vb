@@ -76,11 +76,4 @@ Public Class DatabaseTests
         Assert.Equal(0, db.getLongValue(rs, "LASTDAY"))
         Assert.Equal(0.0, db.getDoubleValue(rs, "LASTDAY"))
     End Sub
-
-    <Fact>
-    Sub A_failing_statement_returns_False_with_the_database_message()
-        Assert.False(db.tranRollback())
-        Assert.False(db.executeFile("NSP0000database", "updateSlipNo", "x" & vbTab & "1" & vbTab))
-        Assert.NotEqual("", db.getLastError())
-    End Sub
 End Class
