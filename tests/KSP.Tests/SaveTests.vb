@@ -18,6 +18,13 @@ Public Class SaveTests
         f.cmd_ship_history.PerformClick()
     End Sub
 
+    ' The first shipment, a sale date of 2026/12/15 and 入力開始.
+    Private Shared Sub StartSaleFromShipment(f As NSF0070MainForm)
+        PickShipment(f)
+        f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
+        f.cmd_kaishi.PerformClick()
+    End Sub
+
     ' 売上記録検索 for 2026/12/10, then 選択 on the row of that sale no.
     Private Shared Sub PickSale(f As NSF0070MainForm, no As String)
         f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "10"
@@ -68,9 +75,7 @@ Public Class SaveTests
     Sub Save_in_insert_mode_records_the_sale_the_shipment_and_the_counter()
         ResetDb()
         RunMain(Sub(f)
-                    PickShipment(f)
-                    f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
-                    f.cmd_kaishi.PerformClick()
+                    StartSaleFromShipment(f)
                     f.txt_price_unit_freght.Text = "1.5"
                     Box("Yes") : Box("OK")
                     f.cmd_save.PerformClick()
@@ -89,9 +94,7 @@ Public Class SaveTests
     Sub Save_without_a_unit_price_asks_for_it_and_saves_nothing()
         ResetDb()
         RunMain(Sub(f)
-                    PickShipment(f)
-                    f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
-                    f.cmd_kaishi.PerformClick()
+                    StartSaleFromShipment(f)
                     f.txt_unit_price.Text = ""
                     Box("OK")
                     f.cmd_save.PerformClick()
@@ -167,9 +170,7 @@ Public Class SaveTests
     Sub A_sale_number_that_exists_rolls_back_and_shows_the_database_message()
         ResetDb("insert into t_sale (no_sale, div_sale) values (1, 1)")
         RunMain(Sub(f)
-                    PickShipment(f)
-                    f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
-                    f.cmd_kaishi.PerformClick()
+                    StartSaleFromShipment(f)
                     Box("Yes") : Box("OK")
                     f.cmd_save.PerformClick()
                     Assert.Equal("1", f.txt_no_sale.Text)
@@ -183,9 +184,7 @@ Public Class SaveTests
     Sub A_later_failing_statement_rolls_back_the_sale_already_inserted()
         ResetDb("drop table t_crt_kanri")
         RunMain(Sub(f)
-                    PickShipment(f)
-                    f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
-                    f.cmd_kaishi.PerformClick()
+                    StartSaleFromShipment(f)
                     Box("Yes") : Box("OK")
                     f.cmd_save.PerformClick()
                 End Sub)
