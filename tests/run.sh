@@ -11,7 +11,7 @@ service mariadb start >/dev/null || service mysql start
 mysql -uroot < db/setup.sql
 mysql -uksp -pksp ksp < db/schema.sql
 mysql -uksp -pksp ksp < db/sample.sql
-dotnet build tests/KSP.Tests/KSP.Tests.vbproj -nologo -v q
+dotnet build tests/KSP.Tests/KSP.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 xvfb-run -a mono "$runner" tests/KSP.Tests/bin/Debug/net48/KSP.Tests.dll -parallel none -noshadow | tee /tmp/ksp-tests.log
 # The closing line in the plain form: N passed, N failed

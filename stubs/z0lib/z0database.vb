@@ -1,10 +1,5 @@
 ' Working replacement for the z0lib framework library (not the original), written from its callers:
 ' z0database and z0dbResultset, on MySqlConnector.
-Imports System.Collections.Generic
-Imports System.Configuration
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports MySqlConnector
 
 Namespace z0lib
     ''' <summary>A result read whole when it opens, with its current row.</summary>

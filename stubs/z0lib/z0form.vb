@@ -1,11 +1,6 @@
 ' Working replacement for the z0lib framework library (not the original), written from its callers: z0form.
 ' It drives a form from its definition file forms/<form class>.def beside the program, plain text in
 ' sections: [events], [dates], [combos], [calcs], [lists], [edit <group>] and [check <group>].
-Imports System.Collections.Generic
-Imports System.Globalization
-Imports System.IO
-Imports System.Reflection
-Imports System.Text.RegularExpressions
 
 Namespace z0lib
     Public Class z0form

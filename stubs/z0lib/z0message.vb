@@ -1,6 +1,4 @@
 ' Working replacement for the z0lib framework library (not the original), written from its callers: z0message.
-Imports System.Collections.Generic
-Imports System.IO
 
 Namespace z0lib
     Public Class z0message

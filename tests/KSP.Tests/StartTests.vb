@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>Start, startup failure and 終了 / closing, from the program's own start.</summary>
 Public Class StartTests
     <Fact>

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports MySqlConnector
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -25,7 +21,7 @@ Friend Module Ui
     End Sub
 
     Public Function Sql(text As String) As Object
-        Using con As New MySqlConnection(Configuration.ConfigurationManager.ConnectionStrings("z0database").ConnectionString)
+        Using con As New MySqlConnection(ConfigurationManager.ConnectionStrings("z0database").ConnectionString)
             con.Open()
             Using cmd As New MySqlCommand(text, con)
                 Return cmd.ExecuteScalar()
