@@ -14,7 +14,7 @@ Namespace z0lib
         Private lvdic_sections As Dictionary(Of String, List(Of String))
         Private lvint_busy As Integer
         Private lvbln_calculating As Boolean
-        Private lvdic_codes As New Dictionary(Of String, List(Of String))
+        Private lvdic_columns As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         Private lvcls_date As New z0date
         Private lvcls_msg As New z0message
         Private lvcls_disp As New z0dispMessage
@@ -57,8 +57,14 @@ Namespace z0lib
             ' Dates, combos and calcs follow their fields before the events of the definition run.
             For Each lstr_line As String In lsection("dates")
                 Dim lstr_target As String = lkey(lstr_line)
-                For Each lstr_part As String In lvalueOf(lstr_line).Split(","c)
-                    AddHandler lcontrol(lstr_part).TextChanged, Sub() lsetDate(lstr_target)
+                Dim lstr_parts() As String = lvalueOf(lstr_line).Split(","c)
+                For Each lstr_part As String In lstr_parts
+                    AddHandler lcontrol(lstr_part).TextChanged, Sub() lsetDate(lstr_target, lstr_parts)
+                Next
+            Next
+            For Each lstr_line As String In lsection("lists")
+                For Each lstr_pair As String In lvalueOf(lstr_line).Split(","c)
+                    lvdic_columns(lkey(lstr_line) & "|" & lstr_pair.Split(":"c)(0).Trim()) = lstr_pair.Split(":"c)(1).Trim()
                 Next
             Next
             For Each lstr_line As String In lsection("combos")
@@ -177,14 +183,9 @@ Namespace z0lib
             If lvint_busy = 0 Then lwrite(lcontrol("txt_changed"), "Text", "1")
         End Sub
 
-        Private Sub lsetDate(ByVal vpstr_target As String)
-            For Each lstr_line As String In lsection("dates")
-                If lkey(lstr_line) = vpstr_target Then
-                    Dim lstr_part() As String = lvalueOf(lstr_line).Split(","c)
-                    Dim lstr_y As String = Trim(getPropString(lstr_part(0))), lstr_m As String = Trim(getPropString(lstr_part(1))), lstr_d As String = Trim(getPropString(lstr_part(2)))
-                    setPropString(vpstr_target, If(lvcls_date.isSeiDate(lstr_y, lstr_m, lstr_d), String.Format("{0:0000}/{1:00}/{2:00}", CInt(lstr_y), CInt(lstr_m), CInt(lstr_d)), ""))
-                End If
-            Next
+        Private Sub lsetDate(ByVal vpstr_target As String, ByVal vpstr_parts() As String)
+            Dim lstr_y As String = Trim(getPropString(vpstr_parts(0))), lstr_m As String = Trim(getPropString(vpstr_parts(1))), lstr_d As String = Trim(getPropString(vpstr_parts(2)))
+            setPropString(vpstr_target, If(lvcls_date.isSeiDate(lstr_y, lstr_m, lstr_d), String.Format("{0:0000}/{1:00}/{2:00}", CInt(lstr_y), CInt(lstr_m), CInt(lstr_d)), ""))
         End Sub
 
         Private Function lisDate(ByVal vpstr_text As String) As Boolean
@@ -200,7 +201,6 @@ Namespace z0lib
             Dim lcmb As ComboBox = lcontrol(vpstr_combo)
             Dim lstr_field As String = vpstr_def(0)
             Dim llst_codes As New List(Of String)
-            lvdic_codes(vpstr_combo) = llst_codes
             lvint_busy += 1
             If vpstr_def(1).StartsWith("@") Then
                 Dim lrec As New z0dbResultset
@@ -285,14 +285,8 @@ Namespace z0lib
         End Function
 
         Private Function lcolumn(ByVal vpstr_list As String, ByVal vpstr_key As String) As String
-            For Each lstr_line As String In lsection("lists")
-                If lkey(lstr_line) = vpstr_list Then
-                    For Each lstr_pair As String In lvalueOf(lstr_line).Split(","c)
-                        If String.Equals(lstr_pair.Split(":"c)(0).Trim(), vpstr_key, StringComparison.OrdinalIgnoreCase) Then Return lstr_pair.Split(":"c)(1).Trim()
-                    Next
-                End If
-            Next
-            Return vpstr_key
+            Dim lstr_column As String = Nothing
+            Return If(lvdic_columns.TryGetValue(vpstr_list & "|" & vpstr_key, lstr_column), lstr_column, vpstr_key)
         End Function
 
         Private Function lsection(ByVal vpstr_name As String) As List(Of String)
