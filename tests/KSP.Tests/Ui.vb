@@ -90,18 +90,20 @@ Friend Module Ui
                     End If
                 End If
                 If ticks > 250 Then
-                    ' Nothing to do for 5 s: record what is stuck and close every form.
+                    ' Nothing to do for 5 s: record what is stuck and close the innermost form, one each time
+                    ' (Mono's loop of a main form closed under a modal box never ends).
                     ticks = 0
                     If failure Is Nothing Then failure = New Exception("stuck with " & steps.Count & " steps left; open: " & String.Join(", ", OpenForms().Select(Function(f) f.GetType().Name & " " & f.Text)))
                     steps.Clear()
-                    For Each f In OpenForms()
-                        If f.GetType().Name = "MessageBoxForm" Then f.Controls.OfType(Of Button)().Last().PerformClick()
-                    Next
-                    For Each f In OpenForms().Where(Function(x) x.GetType().Name <> "MessageBoxForm")
-                        Dim changed = f.Controls.Find("txt_changed", True)
+                    Dim inner = OpenForms().LastOrDefault(Function(x) x.Visible)
+                    If inner Is Nothing Then Exit Sub
+                    If inner.GetType().Name = "MessageBoxForm" Then
+                        inner.Controls.OfType(Of Button)().Last().PerformClick()
+                    Else
+                        Dim changed = inner.Controls.Find("txt_changed", True)
                         If changed.Length > 0 Then changed(0).Text = ""
-                        f.Close()
-                    Next
+                        inner.Close()
+                    End If
                 End If
             End Sub
         timer.Start()
