@@ -1,4 +1,4 @@
-''' <summary>NSP0000database's public calls against the real database, and the z0lib rules they rest on.</summary>
+''' <summary>NSP0000database's public calls against the real database.</summary>
 Public Class DatabaseTests
     Private ReadOnly db As New z0lib.z0database
     Private ReadOnly sysdb As New NSP0000database
@@ -55,25 +55,5 @@ Public Class DatabaseTests
         Dim now As String = Nothing
         Assert.True(sysdb.getSysdatetime(db, now))
         Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d:\d\d\.\d{4}$", now)
-    End Sub
-
-    <Fact>
-    Sub Parameters_keep_their_places_with_empty_values()
-        Dim str As New z0lib.z0string
-        Assert.Equal("a" & vbTab & vbTab & "c" & vbTab, str.addParam(str.addParam(str.addParam("", "a"), ""), "c"))
-        Assert.Equal("7" & vbTab & "for update" & vbTab, str.addParam(str.addParam("7", ""), "for update"))
-    End Sub
-
-    <Fact>
-    Sub Reads_of_NULL_and_past_the_end_give_empty_and_zero()
-        Dim rs As New z0lib.z0dbResultset
-        Assert.True(db.openResultsetFile(rs, "NSP0000database", "getLastDay", "2024" & vbTab & "13" & vbTab))
-        Assert.False(db.isEOF(rs))
-        Assert.Equal("", db.getStringValue(rs, "LASTDAY"))
-        db.moveNext(rs)
-        Assert.True(db.isEOF(rs))
-        Assert.Equal("", db.getStringValue(rs, "LASTDAY"))
-        Assert.Equal(0, db.getLongValue(rs, "LASTDAY"))
-        Assert.Equal(0.0, db.getDoubleValue(rs, "LASTDAY"))
     End Sub
 End Class

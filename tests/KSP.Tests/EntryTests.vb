@@ -4,9 +4,8 @@ Public Class EntryTests
         ResetDb()
     End Sub
 
-    ' The header of a sale as a user types it: sale date, arrival date, codes and moisture no.
+    ' The header of a sale as a user types it: arrival date, codes and moisture no.
     Friend Shared Sub TypeHeader(f As NSF0070MainForm)
-        f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
         f.txt_dts_year2.Text = "2026" : f.txt_dts_month2.Text = "12" : f.txt_dts_day2.Text = "1"
         f.txt_customer.Text = "1" : f.txt_derivery.Text = "1" : f.txt_product.Text = "1" : f.txt_cdGread.Text = "1"
         f.txt_moist.Text = "1001"
@@ -135,14 +134,14 @@ Public Class EntryTests
                     f.txt_moist.Text = "1001" : f.txt_customer.Text = "abc"
                     Box("OK")
                     f.cmd_kaishi.PerformClick()
-                    f.txt_customer.Text = "1" : f.txt_dts_day.Text = "32"
+                    f.txt_customer.Text = "1" : f.txt_dts_day2.Text = "32"
                     Box("OK")
                     f.cmd_kaishi.PerformClick()
                     Assert.Equal("", f.txt_unit_price.Text)
                     Assert.False(f.Frame5.Enabled)
                     Assert.False(f.cmd_save.Enabled)
                 End Sub)
-        Assert.Equal({Msg("errorcheck", "Error.require", "水分No"), Msg("errorcheck", "Error.numeric", "得意先"), Msg("errorcheck", "Error.date", "売上日付")}, Shown)
+        Assert.Equal({Msg("errorcheck", "Error.require", "水分No"), Msg("errorcheck", "Error.numeric", "得意先"), Msg("errorcheck", "Error.date", "到着日")}, Shown)
     End Sub
 
     <Fact>
@@ -162,13 +161,13 @@ Public Class EntryTests
     Sub Cancel_asks_then_returns_to_the_start_of_the_mode()
         RunMain(Sub(f)
                     f.cmd_upd.PerformClick()
-                    f.txt_dts_year.Text = "2026"
+                    f.txt_dts_year2.Text = "2026"
                     Box("No")
                     f.cmd_cancel.PerformClick()
-                    Assert.Equal("2026", f.txt_dts_year.Text)
+                    Assert.Equal("2026", f.txt_dts_year2.Text)
                     Box("Yes")
                     f.cmd_cancel.PerformClick()
-                    Assert.Equal("", f.txt_dts_year.Text)
+                    Assert.Equal("", f.txt_dts_year2.Text)
                     Assert.Equal("upd", f.txt_mode.Text)
                     Assert.Equal("", f.txt_changed.Text)
                 End Sub)

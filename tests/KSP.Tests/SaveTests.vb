@@ -18,16 +18,14 @@ Public Class SaveTests
         f.cmd_ship_history.PerformClick()
     End Sub
 
-    ' The first shipment, a sale date of 2026/12/15 and 入力開始.
+    ' The first shipment and 入力開始.
     Private Shared Sub StartSaleFromShipment(f As NSF0070MainForm)
         PickShipment(f)
-        f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "15"
         f.cmd_kaishi.PerformClick()
     End Sub
 
-    ' 売上記録検索 for 2026/12/10, then 選択 on the row of that sale no.
+    ' 売上記録検索 with no sale date, then 選択 on the row of that sale no.
     Private Shared Sub PickSale(f As NSF0070MainForm, no As String)
-        f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "10"
         OnForm(Of NSF0070SubForm)(Sub(d)
                                       Dim row = Enumerable.Range(0, d.spd_list.RowCount).First(Function(r) CStr(d.spd_list.Rows(r).Cells("Column1").Value) = no)
                                       d.spd_list.CurrentCell = d.spd_list.Rows(row).Cells(0)
@@ -104,11 +102,11 @@ Public Class SaveTests
     End Sub
 
     <Fact>
-    Sub Sale_list_shows_the_sales_of_the_date_with_totals_and_loads_the_chosen_one()
+    Sub Sale_list_shows_the_sales_found_with_totals_and_loads_the_chosen_one()
         ResetDb(Sales)
         RunMain(Sub(f)
                     f.cmd_upd.PerformClick()
-                    f.txt_dts_year.Text = "2026" : f.txt_dts_month.Text = "12" : f.txt_dts_day.Text = "9"
+                    f.txt_customer_search.Text = "9"
                     Box("OK")
                     OnForm(Of NSF0070SubForm)(Sub(d)
                                                   Assert.Equal(0, d.spd_list.RowCount)
@@ -116,7 +114,7 @@ Public Class SaveTests
                                                   d.cmd_end.PerformClick()
                                               End Sub)
                     f.cmd_sale_history.PerformClick()
-                    f.txt_dts_day.Text = "10" : f.txt_div_sale.Text = ""
+                    f.txt_customer_search.Text = "" : f.txt_div_sale.Text = ""
                     OnForm(Of NSF0070SubForm)(Sub(d)
                                                   Assert.Equal(2, d.spd_list.RowCount)
                                                   Assert.Equal("調整", d.spd_list.Rows(1).Cells("Column6").Value)
