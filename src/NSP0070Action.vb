@@ -306,7 +306,8 @@ cancel:
 
         Dim ludt_Main As NPF0070MainForm
         ' The form is copied into this structure once, before any save step. Values that the save
-        ' later writes back to the form do not reach this copy.
+        ' later writes back to the form do not reach this copy, except the slip number that
+        ' lDBInsert sets in both.
         Call lGetMainForm(rpcls_form, ludt_Main)
 
         'キーのチェック'
@@ -1169,6 +1170,7 @@ cancel:
         If lvcls_db.getStringValue(lclsd_resultSet, "FLG_FCS").Equals("1") Then
             rpcls_form.setPropString("txt_name_fsc", "FSC")
         End If
+        lvcls_db.closeResultset(lclsd_resultSet)
         Return True
     End Function
     '------------------------------------------------------------------------'
@@ -1218,6 +1220,7 @@ cancel:
         rpcls_form.setPropString("txt_no_ship_product", lvcls_db.getStringValue(lclsd_resultSet, "NO_SHIP_PRODUCT_SLIP"))
         '重量'
         rpcls_form.setPropString("txt_weight", lvcls_db.getStringValue(lclsd_resultSet, "WEIGHT_DRY"))
+        lvcls_db.closeResultset(lclsd_resultSet)
         Return True
     End Function
     '------------------------------------------------------------------------'
@@ -1255,6 +1258,7 @@ cancel:
         rpcls_form.setPropString("txt_div_tax", lvcls_db.getStringValue(lclsd_resultSet, "DIV_TAX"))
         '単価'
         rpcls_form.setPropString("txt_unit_price", lvcls_db.getStringValue(lclsd_resultSet, "UNIT_PRICE_PRODUCT"))
+        lvcls_db.closeResultset(lclsd_resultSet)
 
         Return True
     End Function
@@ -1502,6 +1506,7 @@ cancel:
         Dim lstr_no_sale As String
         If lgetNo_ShipProductSlip(rpcls_form, lstr_no_sale) = False Then GoTo cancel
         rpcls_form.setPropString("txt_no_sale", lstr_no_sale)
+        rputd_mainform.str_no_sale = lstr_no_sale
 
         Dim lstr_param_common As String
         ' The list is built once and reused by all three statements below; each query file picks

@@ -89,6 +89,22 @@ Public Class SaveTests
     End Sub
 
     <Fact>
+    Sub A_sale_saved_by_another_terminal_meanwhile_moves_this_one_to_the_next_number()
+        ResetDb()
+        RunMain(Sub(f)
+                    StartSaleFromShipment(f)
+                    Assert.Equal("1", f.txt_no_sale.Text)
+                    Sql("insert into t_sale (no_sale, div_sale) values (1, 1); update t_slipno set no_slip = 1 where id = 7")
+                    Box("Yes") : Box("OK")
+                    f.cmd_save.PerformClick()
+                End Sub)
+        Assert.Equal(Msg("common", "info.savesuccess"), Shown(1))
+        Assert.Equal("1001", Sql("select no_moist from t_sale where no_sale = 2"))
+        Assert.Equal(2, CInt(Sql("select no_sale from t_ship_product where no_ship_product_slip = 101")))
+        Assert.Equal(2, CInt(Sql("select no_slip from t_slipno where id = 7")))
+    End Sub
+
+    <Fact>
     Sub Save_without_a_unit_price_asks_for_it_and_saves_nothing()
         ResetDb()
         RunMain(Sub(f)
