@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports KSP.com.z0
 Partial Friend Class NSF0070MainForm
 	Inherits System.Windows.Forms.Form
 #Region "Windows フォーム デザイナで生成されたコード "
