@@ -255,7 +255,6 @@ Class NSP0000database
         Dim lrec_ret As New z0dbResultset
 
         Dim lstr_cond As String
-        Dim lstr_wk As String
 
         '現在の消費税を取得するSQLの編集-------------------------------------
         lstr_cond = ""

@@ -271,9 +271,6 @@ cancel:
         ByRef rpstr_retvalue As String, _
         ByRef rpstr_errormessage As String) As Boolean
 
-        Dim lclsd_resultSet As New z0lib.z0dbResultset
-        Dim lclsd_str As New z0lib.z0string
-
         'required エラーチェック'
         If rpcls_form.getPropString("txt_div_sale") = 0 Then        '区分が売上の場合'
             If rpcls_form.checkItems("inputstart_divSale0") = False Then GoTo cancel
@@ -1106,8 +1103,6 @@ cancel:
             lvcls_disp.dispError(lvcls_db.getLastError)
             Exit Function
         End If
-        Dim vpint_rcnt As Integer                   'レコード件数を格納する変数'
-        vpint_rcnt = 0
 
         '売上伝票番号'
         rpcls_form.setPropString("txt_no_sale", lvcls_db.getStringValue(lclsd_resultSet, "NO_SALE"))
@@ -1197,8 +1192,6 @@ cancel:
             lvcls_disp.dispError(lvcls_db.getLastError)
             Exit Function
         End If
-        Dim vpint_rcnt As Integer                   'レコード件数を格納する変数。
-        vpint_rcnt = 0
 
         ' Customer, delivery, product and grade are taken from the *_SEND columns of the shipment.
         rpcls_form.setPropString("txt_customer", lvcls_db.getStringValue(lclsd_resultSet, "CD_CUSTOMER_SEND"))
@@ -1249,10 +1242,6 @@ cancel:
             lvcls_disp.dispError(lvcls_db.getLastError)
             Exit Function
         End If
-
-        Dim vpint_rcnt As Integer                   'レコード件数を格納する変数'
-
-        vpint_rcnt = 0
 
         '消費税区分'
         rpcls_form.setPropString("txt_div_tax", lvcls_db.getStringValue(lclsd_resultSet, "DIV_TAX"))
@@ -1315,8 +1304,6 @@ cancel:
         ByRef rpcls_form As z0lib.z0form, _
         ByRef rpstr_params As String) As Boolean
 
-        Dim lclsd_str As New z0lib.z0string
-
         rpstr_params = ""
         rpstr_params = lvcls_str.addParam(rpstr_params, Trim(rpcls_form.getPropString("txt_dts_year")))
         rpstr_params = lvcls_str.addParam(rpstr_params, Trim(rpcls_form.getPropString("txt_dts_month")))
@@ -1361,8 +1348,6 @@ cancel:
     Private Function lsetSQLParamsSelectShip( _
         ByRef rpcls_form As z0lib.z0form, _
         ByRef rpstr_params As String) As Boolean
-
-        Dim lclsd_str As New z0lib.z0string
 
         rpstr_params = ""
         rpstr_params = lvcls_str.addParam(rpstr_params, Trim(rpcls_form.getPropString("txt_dts_year2")))
@@ -1569,8 +1554,6 @@ cancel:
             ByRef rpcls_form As z0lib.z0form, _
             ByRef rputd_mainform As NPF0070MainForm) As Boolean
 
-        Dim lclsd_str As New z0lib.z0string
-
         ' One transaction covering the lock step and the sale update only. Unlike insert and
         ' delete, this leaves the shipment status, the processing status and the slip counter
         ' alone.
@@ -1615,7 +1598,6 @@ cancel:
             ByRef rpcls_form As z0lib.z0form, _
             ByRef rputd_mainform As NPF0070MainForm) As Boolean
 
-        Dim lclsd_str As New z0lib.z0string
         Dim lstr_param_common As String
 
         ' Mirrors lDBInsert in one transaction: it deletes the sale, resets the shipment's
