@@ -521,17 +521,17 @@ cancel:
         ByRef rpstr_errormessage As String) As Boolean
 
         'param items = %setPropTax%,%getPropDate_Year%,1
-        Dim lstr_ProName_SetReMoney As String = vpstr_params(0)
+        Dim lstr_ProName_SetRateTax As String = vpstr_params(0)
         ' vpstr_params(0) names the property that receives the rate, and (1) names the property
-        ' holding the date. (2) is the day as text; a non-numeric day becomes 1.
+        ' holding the date. (2) is the id for getNowTax as text; a non-numeric one becomes 1.
         Dim lstr_Value_DtSold As String = rpcls_form.getPropString(vpstr_params(1))
-        Dim lstr_Value_Day As String = vpstr_params(2)
+        Dim lstr_Value_Id As String = vpstr_params(2)
 
-        Dim lint_Day As Integer
-        If IsNumeric(lstr_Value_Day) Then
-            lint_Day = CInt(lstr_Value_Day)
+        Dim lint_Id As Integer
+        If IsNumeric(lstr_Value_Id) Then
+            lint_Id = CInt(lstr_Value_Id)
         Else
-            lint_Day = 1
+            lint_Id = 1
         End If
 
         '消費税率の取得'
@@ -540,11 +540,11 @@ cancel:
         If lvcls_sysdb.getNowTax( _
             lvcls_db, _
                 lstr_Value_DtSold, _
-                lint_Day, _
+                lint_Id, _
                 lint_rateTax) = False Then Exit Function
 
         ' The rate is held as an Integer, so only whole-number rates reach the form.
-        rpcls_form.setPropString(lstr_ProName_SetReMoney, lint_rateTax)
+        rpcls_form.setPropString(lstr_ProName_SetRateTax, lint_rateTax)
 
         Return True
     End Function
@@ -815,8 +815,8 @@ cancel:
         If lsetSQLParamsSearchSale(lclsd_form, vpstr_params) = False Then Exit Function
 
         Dim vpint_rcnt As Integer               'レコード件数を格納する変数'
-        Dim vpint_members As Long               '員数計'
-        Dim vpint_weights As Long               '金額計'
+        Dim vpint_money_sale As Long            '売上金額計'
+        Dim vpint_total_money As Long           '合計金額計'
         Dim vpi_listrow As Integer              'リストの出力行番号'
 
         If lvcls_db.openResultsetFile( _
@@ -830,8 +830,8 @@ cancel:
         End If
 
         vpint_rcnt = 0
-        vpint_members = 0
-        vpint_weights = 0
+        vpint_money_sale = 0
+        vpint_total_money = 0
 
         '--------------------------------------------------'
         ' 読込デーベースのデータ表示'
@@ -879,20 +879,19 @@ cancel:
             rpcls_form.setListPropString("spd_list", vpi_listrow, "total_money", lvcls_db.getStringValue(lclsd_resultSet, "TOTAL_MONEY"))
 
             '売上金額をここで計算してしまう
-            vpint_members = vpint_members + lvcls_db.getDoubleValue(lclsd_resultSet, "MONEY_SALE")
+            vpint_money_sale = vpint_money_sale + lvcls_db.getDoubleValue(lclsd_resultSet, "MONEY_SALE")
             ' Both totals are Long. Each Double from getDoubleValue is added, and under Option
             ' Strict Off the sum goes back to Long with to-even rounding, so fractions are rounded
             ' at every row. For example 0 + 100.5 gives 100, and 100 + 0.5 gives 100 again.
-            ' vpint_members sums MONEY_SALE and vpint_weights sums TOTAL_MONEY.
-            vpint_weights = vpint_weights + lvcls_db.getDoubleValue(lclsd_resultSet, "TOTAL_MONEY")
+            vpint_total_money = vpint_total_money + lvcls_db.getDoubleValue(lclsd_resultSet, "TOTAL_MONEY")
 
             lvcls_db.moveNext(lclsd_resultSet)      '次のレコードへ移行する。'
 
         End While
         ' The "#,###" format prints nothing for zero, so an empty list or a total of 0 leaves
         ' these fields blank rather than showing 0. 1234567 shows as 1,234,567.
-        rpcls_form.setPropString("txt_money_sale", vpint_members.ToString("#,###"))
-        rpcls_form.setPropString("txt_money_sale_freight", vpint_weights.ToString("#,###"))
+        rpcls_form.setPropString("txt_money_sale", vpint_money_sale.ToString("#,###"))
+        rpcls_form.setPropString("txt_money_sale_freight", vpint_total_money.ToString("#,###"))
         rpcls_form.setListPropRefresh("spd_list", True)
         lvcls_db.closeResultset(lclsd_resultSet)
         Return True
